@@ -334,9 +334,7 @@ Public Class Add_iMsx
 
             ntext = ("\msx2\dmsx2.txt")
             nomedir = ("\msx2")
-            ' This differs from ntext only in letter case. Windows file names ignore case, so
-            ' loading and saving use the same file.
-            nometext = ("\MSX2\dMSX2.txt")
+            nometext = ("\msx2\dmsx2.txt")
             CheckBox1.Checked = False
             CheckBox3.Checked = False
             CheckBox4.Checked = False
@@ -365,8 +363,8 @@ Public Class Add_iMsx
             cancella()
 
             ntext = ("\turbo\dturbo.txt")
-            nomedir = ("\Turbo")
-            nometext = ("\turbo\dTurbo.txt")
+            nomedir = ("\turbo")
+            nometext = ("\turbo\dturbo.txt")
             CheckBox1.Checked = False
             CheckBox3.Checked = False
             CheckBox2.Checked = False
