@@ -90,6 +90,7 @@ Public Class Add_iMsx
         ' This folder is captured once at load. Every list, lookup file and save path is built
         ' from it, so later changes to the current directory do not move them.
         primadir = CurDir()
+        AddHandler ListBox1.KeyPress, Sub(s, ev) ListBox1_KeyPres(ev.KeyChar)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -151,9 +152,9 @@ Public Class Add_iMsx
 
         For Index = 0 To ListBox1.Items.Count - 1
 
-            If keyChar = ListBox1.Items.Item(Index).chars(1) Then
+            If keyChar = ListBox1.Items.Item(Index).chars(0) Then
 
-                ListBox1.SelectedItem = ListBox1.SelectedIndex
+                ListBox1.SelectedIndex = Index
             End If
 
         Next Index
