@@ -29,7 +29,7 @@ Public Class FormTests
     End Function
 
     Private Function Lines(name As String) As String()
-        Return C(Of ListBox)(name).Items.Cast(Of Object)().Select(Function(o) CStr(o)).ToArray()
+        Return C(Of ListBox)(name).Items.Cast(Of String)().ToArray()
     End Function
 
     Private Function Shipped(file As String) As String()
