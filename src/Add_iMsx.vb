@@ -99,7 +99,8 @@ Public Class Add_iMsx
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' StreamWriter replaces the whole file. ntext is set only when a model check box is
-        ' ticked, so one must be ticked before saving.
+        ' ticked; before that there is no list file to write, so Save does nothing.
+        If ntext = "" Then Exit Sub
         Dim file As New System.IO.StreamWriter(primadir & ntext)
         Dim h As Integer
         ' Items are written in ListBox3 order, which is sorted, so the file comes out ordered by

@@ -139,6 +139,7 @@ Public Class FormTests
 
     <Fact>
     Public Sub SaveWritesList3ToTheModelFileInOrder()
+        C(Of Button)("Button2").PerformClick()
         C(Of CheckBox)("CheckBox1").Checked = True
         AddKnightmare()
 
