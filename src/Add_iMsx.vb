@@ -115,7 +115,7 @@ Public Class Add_iMsx
 
         file.Close()
 
-        ListBox1.SelectedIndex = 0
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
