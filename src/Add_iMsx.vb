@@ -140,9 +140,9 @@ Public Class Add_iMsx
 
 
         ListBox2.Sorted = True
-        ListBox2.Items.Add(CStr(titolo) + CStr(casa) + CStr(anno) + CStr(genere) + CStr(type) + CStr(filename))
+        ListBox2.Items.Add(titolo + casa + anno + genere + type + filename)
         ListBox3.Sorted = True
-        ListBox3.Items.Add(CStr(titolo) + CStr(casa) + CStr(anno) + CStr(genere) + CStr(type) + CStr(filename))
+        ListBox3.Items.Add(titolo + casa + anno + genere + type + filename)
 
         Label7.Text = CStr(ListBox3.Items.Count)
 
@@ -271,7 +271,7 @@ Public Class Add_iMsx
         Dim files2 As String() = Directory.GetFiles(dirname)
         For Each foundfile As String In files2
             nfile = Path.GetFileName(foundfile)
-            ComboBox1.Items.Add(CStr(nfile))
+            ComboBox1.Items.Add(nfile)
         Next
         arrName = File.ReadAllLines(nomefiletext)
         For Each blore In arrName
@@ -288,7 +288,7 @@ Public Class Add_iMsx
         blarray1 = File.ReadAllLines(nomefiletext)
         For Each bliot In blarray1
             ListBox3.Sorted = True
-            ListBox3.Items.Add(CStr(bliot))
+            ListBox3.Items.Add(bliot)
 
 
 
