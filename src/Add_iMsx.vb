@@ -9,30 +9,20 @@ Public Class Add_iMsx
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Copies the choice into the text box, whose TextChanged handler then caps its length.
-        ac = CStr(ComboBox1.SelectedItem)
-        TextBox2.Text = ac
+        TextBox2.Text = CStr(ComboBox1.SelectedItem)
     End Sub
-    Dim ac As String
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
-        bc = CStr(ComboBox2.SelectedItem)
-        TextBox4.Text = bc
+        TextBox4.Text = CStr(ComboBox2.SelectedItem)
     End Sub
-    Dim bc As String
     Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
-        cc = CStr(ComboBox3.SelectedItem)
-        TextBox5.Text = cc
+        TextBox5.Text = CStr(ComboBox3.SelectedItem)
     End Sub
-    Dim cc As String
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
-        dc = CStr(ComboBox4.SelectedItem)
-        TextBox1.Text = dc
+        TextBox1.Text = CStr(ComboBox4.SelectedItem)
     End Sub
-    Dim dc As String
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
-        ec = CStr(ComboBox5.SelectedItem)
-        TextBox6.Text = ec
+        TextBox6.Text = CStr(ComboBox5.SelectedItem)
     End Sub
-    Dim ec As String
     Dim titolo As String
     Dim casa As String
     Dim anno As String
