@@ -23,12 +23,6 @@ Public Class Add_iMsx
     Private Sub ComboBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
         TextBox6.Text = CStr(ComboBox5.SelectedItem)
     End Sub
-    Dim titolo As String
-    Dim casa As String
-    Dim anno As String
-    Dim genere As String
-    Dim type As String
-    Dim filename As String
     Private Sub listbox1_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
         Dim titolo As String
         Dim casa As String
@@ -217,7 +211,6 @@ Public Class Add_iMsx
             textboxstring = textboxstring.Substring(0, 6)
         End If
         TextBox1.Text = textboxstring
-        textboxstring = textboxstring.PadRight(5, " "c)
     End Sub
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
