@@ -234,9 +234,9 @@ Public Class Add_iMsx
         nomefiletext = primadir & nometext
 
         Dim arrName As String()
-        Dim blore As String
-        Dim bliot As String
-        Dim blarray1 As String()
+        Dim gameline As String
+        Dim copyline As String
+        Dim arrCopy As String()
         Dim nfile As String
         Dim nomedate As String
         Dim nomehouse As String
@@ -251,16 +251,16 @@ Public Class Add_iMsx
 
         ' carica only appends to ListBox1 and the combo boxes. Callers run cancella first, so
         ' switching model does not mix two lists.
-        Dim files2 As String() = Directory.GetFiles(dirname)
-        For Each foundfile As String In files2
+        Dim files As String() = Directory.GetFiles(dirname)
+        For Each foundfile As String In files
             nfile = Path.GetFileName(foundfile)
             ComboBox1.Items.Add(nfile)
         Next
         arrName = File.ReadAllLines(nomefiletext)
-        For Each blore In arrName
+        For Each gameline In arrName
 
             ListBox1.Sorted = True
-            ListBox1.Items.Add(blore)
+            ListBox1.Items.Add(gameline)
 
 
         Next
@@ -268,30 +268,30 @@ Public Class Add_iMsx
         Label7.Text = CStr(arrName.Length)
         ' The list file is read a second time to fill ListBox3, the copy that edits and Save work
         ' on.
-        blarray1 = File.ReadAllLines(nomefiletext)
-        For Each bliot In blarray1
+        arrCopy = File.ReadAllLines(nomefiletext)
+        For Each copyline In arrCopy
             ListBox3.Sorted = True
-            ListBox3.Items.Add(bliot)
+            ListBox3.Items.Add(copyline)
 
 
 
         Next
 
-        Dim dec2() As String = File.ReadAllLines(nomehouse)
-        For Each bluff As String In dec2
-            ComboBox2.Items.Add(bluff)
+        Dim houses() As String = File.ReadAllLines(nomehouse)
+        For Each house As String In houses
+            ComboBox2.Items.Add(house)
             ComboBox2.Sorted = True
 
         Next
 
-        Dim dec() As String = File.ReadAllLines(nomekind)
-        For Each item As String In dec
+        Dim kinds() As String = File.ReadAllLines(nomekind)
+        For Each item As String In kinds
             ComboBox3.Items.Add(item)
 
         Next
-        Dim dec3() As String = File.ReadAllLines(nomedate)
-        For Each bla As String In dec3
-            ComboBox5.Items.Add(bla)
+        Dim years() As String = File.ReadAllLines(nomedate)
+        For Each year As String In years
+            ComboBox5.Items.Add(year)
 
         Next
 
