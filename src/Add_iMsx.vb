@@ -74,7 +74,7 @@ Public Class Add_iMsx
         ' This folder is captured once at load. Every list, lookup file and save path is built
         ' from it, so later changes to the current directory do not move them.
         primadir = CurDir()
-        AddHandler ListBox1.KeyPress, Sub(s, ev) ListBox1_KeyPres(ev.KeyChar)
+        AddHandler ListBox1.KeyPress, Sub(s, ev) ListBox1_KeyPress(ev.KeyChar)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -132,7 +132,7 @@ Public Class Add_iMsx
 
     End Sub
 
-    Private Sub ListBox1_KeyPres(ByVal keyChar As Char)
+    Private Sub ListBox1_KeyPress(ByVal keyChar As Char)
         Dim Index As Integer
 
         For Index = 0 To ListBox1.Items.Count - 1
